@@ -14,11 +14,14 @@ Public Class MainTests
         Return Find(Of RichTextBox)(form, "txtResults").Text.Replace(vbCr, "")
     End Function
 
-    ''' <summary>Moves a slider as a user drags it and returns the label beside it.</summary>
-    Private Shared Function Move(form As Main, slider As String, value As Integer, label As String) As String
+    ''' <summary>Moves a slider as a user drags it, then checks the label beside it and lines of the report.</summary>
+    Private Shared Sub Slide(form As Main, slider As String, value As Integer, label As String, shown As String, ParamArray lines As String())
         Find(Of TrackBar)(form, slider).Value = value
-        Return Find(Of Label)(form, label).Text
-    End Function
+        Assert.Equal(shown, Find(Of Label)(form, label).Text)
+        For Each line In lines
+            Assert.Contains(line, Report(form))
+        Next
+    End Sub
 
     Private Shared Function ColorOf(form As Main, text As String) As Color
         Dim box = Find(Of RichTextBox)(form, "txtResults")
@@ -64,87 +67,66 @@ Public Class MainTests
     <Fact>
     Public Sub HostSlidersWriteLabelsReportAndRpupMin()
         Using form = Shown()
-            Assert.Equal("1.00 V", Move(form, "HostVOLSlider", 100, "lblHostVOL"))
-            Assert.Contains("HOST PARAMETERS:" & vbLf & "VOL: 1.00V", Report(form))
-            Assert.Contains("Rpup Min: 776 Ohms", Report(form))
-            Assert.Equal("0.10 V", Move(form, "HostVILSlider", 10, "lblHostVIL"))
-            Assert.Contains("Max VIL: 0.10V" & vbLf & vbLf & "SLAVE", Report(form))
-            Assert.Contains("Rpup Min: 3700 Ohms", Report(form))
-            Assert.Equal("0.10 mA", Move(form, "HostIOLSlider", 1, "lblHostIOL"))
-            Assert.Contains("VOL: 1.00V" & vbLf & "IOL: 0.10mA", Report(form))
-            Assert.Contains("Rpup Min: 66000 Ohms", Report(form))
+            Slide(form, "HostVOLSlider", 100, "lblHostVOL", "1.00 V", "HOST PARAMETERS:" & vbLf & "VOL: 1.00V", "Rpup Min: 776 Ohms")
+            Slide(form, "HostVILSlider", 10, "lblHostVIL", "0.10 V", "Max VIL: 0.10V" & vbLf & vbLf & "SLAVE", "Rpup Min: 3700 Ohms")
+            Slide(form, "HostIOLSlider", 1, "lblHostIOL", "0.10 mA", "VOL: 1.00V" & vbLf & "IOL: 0.10mA", "Rpup Min: 66000 Ohms")
         End Using
     End Sub
 
     <Fact>
     Public Sub SlaveSlidersWriteLabelsReportAndFigures()
         Using form = Shown()
-            Assert.Equal("0.500 mA", Move(form, "SlaveIMAXSlider", 500, "lblSlaveIMAX"))
-            Assert.Contains("Maximum Current Required (Imax): 0.500mA", Report(form))
-            Assert.Contains("Rpup Max: 2000 Ohms - O.K.", Report(form))
-            Assert.Equal("3.00 V", Move(form, "SlaveVpupMinSlider", 300, "lblSlaveVpupMin"))
-            Assert.Contains("Minimum Operating Voltage (Vpup Min): 3.00V", Report(form))
-            Assert.Contains("Rpup Min. Deliverable Current: 1.717mA", Report(form))
-            Assert.Contains("Rpup Max: 1600 Ohms - O.K.", Report(form))
-            Assert.Equal("0.80 V", Move(form, "SlaveVOLSlider", 80, "lblSlaveVOL"))
-            Assert.Contains("SLAVE PARAMETERS:" & vbLf & "VOL: 0.80V", Report(form))
-            Assert.Contains("Rpup Min: 750 Ohms", Report(form))
-            Assert.Equal("0.20 V", Move(form, "SlaveVILSlider", 20, "lblSlaveVIL"))
-            Assert.Contains("Max VIL: 0.20V" & vbLf & "Minimum", Report(form))
-            Assert.Contains("Rpup Min: 1271 Ohms", Report(form))
-            Assert.Equal("2.00 mA", Move(form, "SlaveIOLSlider", 20, "lblSlaveIOL"))
-            Assert.Contains("VOL: 0.80V" & vbLf & "IOL: 2.00mA", Report(form))
-            Assert.Contains("Rpup Min: 1500 Ohms", Report(form))
-            Assert.Equal("4.10 V", Move(form, "SlaveVpupMaxSlider", 410, "lblSlaveVpupMax"))
-            Assert.Contains("Maximum Operating Voltage (Vpup Max): 4.10V", Report(form))
-            Assert.Contains("Vpup Max: 4.200V - PROBLEM", Report(form))
+            Slide(form, "SlaveIMAXSlider", 500, "lblSlaveIMAX", "0.500 mA",
+                  "Maximum Current Required (Imax): 0.500mA", "Rpup Max: 2000 Ohms - O.K.")
+            Slide(form, "SlaveVpupMinSlider", 300, "lblSlaveVpupMin", "3.00 V", "Minimum Operating Voltage (Vpup Min): 3.00V",
+                  "Rpup Min. Deliverable Current: 1.717mA", "Rpup Max: 1600 Ohms - O.K.")
+            Slide(form, "SlaveVOLSlider", 80, "lblSlaveVOL", "0.80 V", "SLAVE PARAMETERS:" & vbLf & "VOL: 0.80V", "Rpup Min: 750 Ohms")
+            Slide(form, "SlaveVILSlider", 20, "lblSlaveVIL", "0.20 V", "Max VIL: 0.20V" & vbLf & "Minimum", "Rpup Min: 1271 Ohms")
+            Slide(form, "SlaveIOLSlider", 20, "lblSlaveIOL", "2.00 mA", "VOL: 0.80V" & vbLf & "IOL: 2.00mA", "Rpup Min: 1500 Ohms")
+            Slide(form, "SlaveVpupMaxSlider", 410, "lblSlaveVpupMax", "4.10 V",
+                  "Maximum Operating Voltage (Vpup Max): 4.10V", "Vpup Max: 4.200V - PROBLEM")
         End Using
     End Sub
 
     <Fact>
     Public Sub SupplyOutsideSlaveRangeIsReportedWithoutPullup()
         Using form = Shown()
-            Assert.Equal("2.80 V", Move(form, "SystemVpupSlider", 280, "lblVpup"))
+            Slide(form, "SystemVpupSlider", 280, "lblVpup", "2.80 V", "Vpup Min: 2.660V - PROBLEM",
+                  "Vpup Min Corrective Action: Raise the system's supply level above 2.80V.")
             Dim minimum = Find(Of Label)(form, "lblMinVpup")
             Assert.Equal("2.660V Violation - Does not meet slave device's minimum Vpup voltage.", minimum.Text)
             Assert.Equal(Color.Red, minimum.ForeColor)
-            Assert.Contains("Vpup Min: 2.660V - PROBLEM", Report(form))
-            Assert.Contains("Vpup Min Corrective Action: Raise the system's supply level above 2.80V.", Report(form))
             Assert.Equal(Color.Red, ColorOf(form, "Vpup Min: 2.660V - PROBLEM"))
             Assert.DoesNotContain("PULLUP RESISTOR", Report(form))
 
-            Move(form, "SystemVpupSlider", 600, "lblVpup")
+            Slide(form, "SystemVpupSlider", 600, "lblVpup", "6.00 V", "Vpup Max: 6.300V - PROBLEM",
+                  "Vpup Max Corrective Action: Lower the system's supply level below 5.25V.")
             Dim maximum = Find(Of Label)(form, "lblMaxVpup")
             Assert.Equal("6.300V Violation", maximum.Text)
             Assert.Equal(Color.Red, maximum.ForeColor)
             Assert.Equal(Color.Green, minimum.ForeColor)
-            Assert.Contains("Vpup Max: 6.300V - PROBLEM", Report(form))
-            Assert.Contains("Vpup Max Corrective Action: Lower the system's supply level below 5.25V.", Report(form))
             Assert.DoesNotContain("PULLUP RESISTOR", Report(form))
 
-            Move(form, "SystemVpupSlider", 400, "lblVpup")
-            Assert.Equal("+/-10%", Move(form, "VpupToleranceSlider", 10, "lblVpupTolerance"))
+            Slide(form, "SystemVpupSlider", 400, "lblVpup", "4.00 V")
+            Slide(form, "VpupToleranceSlider", 10, "lblVpupTolerance", "+/-10%",
+                  "Supply Tolerance: +/-10%" & vbLf & "Vpup Min: 3.600V - O.K." & vbLf & "Vpup Max: 4.400V - O.K.", "PULLUP RESISTOR")
             Assert.Equal("3.600V", minimum.Text)
             Assert.Equal("4.400V", maximum.Text)
             Assert.Equal(Color.Green, maximum.ForeColor)
-            Assert.Contains("Supply Tolerance: +/-10%" & vbLf & "Vpup Min: 3.600V - O.K." & vbLf & "Vpup Max: 4.400V - O.K.", Report(form))
             Assert.Equal(Color.Green, ColorOf(form, "Vpup Max: 4.400V - O.K."))
-            Assert.Contains("PULLUP RESISTOR", Report(form))
         End Using
     End Sub
 
     <Fact>
     Public Sub RpupMaxFollowsTheDeliverableCurrentAndTheTimingLimit()
         Using form = Shown()
-            Move(form, "SlaveIMAXSlider", 4000, "lblSlaveIMAX")
-            Assert.Contains("Rpup Min: 466 Ohms", Report(form))
-            Assert.Contains("Max Deliverable Current: 2.146mA - PROBLEM", Report(form))
+            Slide(form, "SlaveIMAXSlider", 4000, "lblSlaveIMAX", "4.000 mA",
+                  "Rpup Min: 466 Ohms", "Max Deliverable Current: 2.146mA - PROBLEM")
             Assert.Equal(Color.Red, ColorOf(form, "Max Deliverable Current: 2.146mA - PROBLEM"))
             Assert.DoesNotContain("Rpup Max", Report(form))
 
-            Move(form, "SlaveIMAXSlider", 1, "lblSlaveIMAX")
-            Assert.Contains("Rpup Min. Deliverable Current: 2.146mA", Report(form))
-            Assert.Contains("Rpup Max: 1000000 Ohms" & vbLf & "Rpup Max Note: Rpup values above 2.2k Ohms may adversely affect timing.", Report(form))
+            Slide(form, "SlaveIMAXSlider", 1, "lblSlaveIMAX", "0.001 mA", "Rpup Min. Deliverable Current: 2.146mA",
+                  "Rpup Max: 1000000 Ohms" & vbLf & "Rpup Max Note: Rpup values above 2.2k Ohms may adversely affect timing.")
             Assert.Equal(Color.Red, ColorOf(form, "Rpup Max: 1000000 Ohms"))
         End Using
     End Sub
