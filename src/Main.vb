@@ -271,14 +271,14 @@ Public Class Main
             
             Dim Rpup2 As Double
             ' Worked example at the load defaults: HostIOLresistor = 0.6 / 0.0085 = 70.59 and
-            ' SlaveIOLresistor = 0.4 / 0.004 = 100. That gives HostVILresistor = 0.5 / 70.59 =
-            ' 0.00708 and SlaveVILresistor = 0.8 / 100 = 0.008.
-            Dim HostVILresistor As Double = SlaveVIL / HostIOLresistor  'Max host resistor to meet Host VIL requirement
-            Dim SlaveVILresistor As Double = HostVIL / SlaveIOLresistor
+            ' SlaveIOLresistor = 0.4 / 0.004 = 100. That gives HostVILcurrent = 0.5 / 70.59 =
+            ' 0.00708 and SlaveVILcurrent = 0.8 / 100 = 0.008.
+            Dim HostVILcurrent As Double = SlaveVIL / HostIOLresistor  'Current the host sinks with the bus at the slave's VIL
+            Dim SlaveVILcurrent As Double = HostVIL / SlaveIOLresistor
             ' With SystemMinVpup at 3.8 V this gives Rpup1 = 3.3 / 0.00708 = 466 Ohms and Rpup2 =
             ' 3.0 / 0.008 = 375 Ohms. The larger value is kept, so RpupMin is 466.
-            Rpup1 = (SystemMinVpup - SlaveVIL) / HostVILresistor          'Min Rpup that will meet Host VIL requiremnt
-            Rpup2 = (SystemMinVpup - HostVIL) / SlaveVILresistor         'Min Rpup that will meet Slave VIL requirement
+            Rpup1 = (SystemMinVpup - SlaveVIL) / HostVILcurrent          'Min Rpup that will meet Host VIL requiremnt
+            Rpup2 = (SystemMinVpup - HostVIL) / SlaveVILcurrent         'Min Rpup that will meet Slave VIL requirement
             If Rpup1 > Rpup2 Then
                 RpupMin = Rpup1
             Else
