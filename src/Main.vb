@@ -263,10 +263,10 @@ Public Class Main
         If SystemMinVpup >= SlaveVpupMin And SystemMaxVpup <= SlaveVpupMax Then
             ' During Main_Load these divisions can see zero inputs. Double division then yields
             ' Infinity or NaN rather than throwing.
-            Dim HostIOLConverted As Double = HostIOL * 0.001
-            Dim SlaveIOLConverted As Double = SlaveIOL * 0.001
-            Dim HostIOLresistor As Double = HostVOL / HostIOLConverted 'Min host resistor to meet driver's current requirements
-            Dim SlaveIOLresistor As Double = SlaveVOL / SlaveIOLConverted
+            Dim HostIOLAmps As Double = HostIOL * 0.001
+            Dim SlaveIOLAmps As Double = SlaveIOL * 0.001
+            Dim HostIOLresistor As Double = HostVOL / HostIOLAmps 'Min host resistor to meet driver's current requirements
+            Dim SlaveIOLresistor As Double = SlaveVOL / SlaveIOLAmps
             Dim Rpup1 As Double
             
             Dim Rpup2 As Double
